@@ -1,0 +1,12 @@
+Public Class frmInfo
+
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        lblVersion.Text = "Version " & My.Application.Info.Version.ToString()
+    End Sub
+
+End Class
