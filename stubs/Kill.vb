@@ -1,5 +1,5 @@
 ' Stand-in for Visual Basic's Kill, compiled only off Windows: under Mono a leading dot is the
-' hidden attribute, which SetAttr cannot clear, so the run-time Kill passes such a file by.
+' hidden attribute, which SetAttr cannot clear, so the run-time Kill does not find such a file.
 ' This one deletes the file the path names, hidden or not.
 Public Module KillStub
 
