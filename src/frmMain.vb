@@ -118,7 +118,7 @@ Public Class frmMain
         Try
             DeleteDirectory(strCookieDir)
             lblError.Text = "cookies deleted"
-            lblDir.Text = "Empty"
+            lblDirSize.Text = "Empty"
         Catch ex As Exception
             lblError.Text = "Could not remove " & lblFile.Text
             MessageBox.Show("Could not remove " & lblFile.Text, "Warning", MessageBoxButtons.OK, MessageBoxIcon.Warning)

@@ -90,7 +90,7 @@ Public Class FrmMainTests
         Assert.True(Directory.Exists(Path.Combine(cookies, "sub", "deeper")))
         Assert.Empty(boxTitles)
         Assert.Equal("cookies deleted", main.lblError.Text)
-        Assert.Equal("Empty", main.lblDir.Text)
+        Assert.Equal("Empty", main.lblDirSize.Text)
     End Sub
 
     <Fact>
